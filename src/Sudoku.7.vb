@@ -34,12 +34,12 @@ Partial Friend Class Sudoku
     Private array4(,) As Integer
     ''' <summary>
     ''' True once the completion message has been shown. It stops the message repeating and ends the
-    ''' solve loop early; Button21_Click clears it.
+    ''' solve loop early; cmd_clear_Click clears it.
     ''' </summary>
     Private sudokutag As Boolean
     Private NUMBERFOUND As Integer
     ''' <summary>
-    ''' Read by Button22_Click after each cmd_percent_Click call.
+    ''' Read by cmd_solve_Click after each cmd_percent_Click call.
     ''' </summary>
     Public PERCENTCORRECT As Decimal
 
@@ -106,7 +106,7 @@ Partial Friend Class Sudoku
     ''' if the grid is already marked complete; otherwise it runs cmd_A_Click and then dump_Click.
     ''' Pass 5 keeps the previous status text.
     ''' </summary>
-    Private Sub Button22_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmd_solve_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         NUMBERFOUND = 0
         Dim xx As Integer
         For xx = 1 To 8
@@ -165,7 +165,7 @@ Partial Friend Class Sudoku
     ''' array99temp, array3 and array4 to accept index 11 in both dimensions, and array5 to accept
     ''' 11 by 81; otherwise an IndexOutOfRangeException is raised.
     ''' </summary>
-    Private Sub Button21_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmd_clear_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim xx, yy As Integer
 
         sudokutag = False
@@ -290,6 +290,17 @@ Partial Friend Class Sudoku
         ' Set again after cmd_remove_Click, so the grid counts as unsolved whatever that handler
         ' left in the flag.
         sudokutag = False
+    End Sub
+
+    ''' <summary>
+    ''' Turns every cell that reads as 0, such as the " 0" that Str gives, into "", the empty cell
+    ''' that dump_Click draws blank.
+    ''' </summary>
+    Private Sub cmd_remove_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim n As Integer
+        For n = 1 To 81
+            If Val(TEXTBOXARRAY(n)) = 0 Then TEXTBOXARRAY(n) = ""
+        Next
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -309,6 +309,50 @@ Err_Handler:
         MsgBox("Error opening file", MsgBoxStyle.Information)
     End Sub
 
+    ''' <summary>
+    ''' Writes the grid in the form cmd_open_Click reads: one line of Str(n) for each cell, row by
+    ''' row, 0 for an empty one. A cancelled dialog leaves FileName empty and lands in Err_Handler.
+    ''' </summary>
+    Private Sub cmd_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        On Error GoTo Err_Handler
+        Dim sfd As New SaveFileDialog
+        Dim sw As StreamWriter
+        Dim line As String = ""
+        Dim n As Integer
+
+        sfd.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
+        sfd.FilterIndex = 1
+        sfd.ShowDialog()
+
+        For n = 1 To 81
+            line = line & Str(Val(TEXTBOXARRAY(n)))
+        Next
+        sw = New StreamWriter(sfd.FileName)
+        sw.WriteLine(line)
+        sw.Close()
+        Exit Sub
+Err_Handler:
+        MsgBox("Error saving file", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Counterpart of mnu_open2_Click: writes the entry in txt_register as the first line of the
+    ''' settings file that mnu_open2_Click reads.
+    ''' </summary>
+    Private Sub mnu_save2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        On Error GoTo Err_Handler
+        Dim sw As StreamWriter
+
+        sw = New StreamWriter("\Program Files\Sudoku Solver\settings.txt")
+        sw.WriteLine(txt_register.Text)
+        sw.Close()
+        Exit Sub
+
+Err_Handler:
+        MsgBox("Error saving file", MsgBoxStyle.Information)
+        MsgBox(Err().Description)
+    End Sub
+
     Private Sub mnu_open2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         On Error GoTo Err_Handler
         
