@@ -265,8 +265,8 @@ Partial Friend Class Sudoku
             ' Filled cells are skipped, so only empty cells contribute candidates.
             If ARYROW(1, 0) <> 1 Then GoTo 51
             SELECTEDBOXCOUNT = 1
-            SELECTEDROW = 1
-            SELECTEDCOL = 1
+            txt_row.Text = "1"
+            txt_col.Text = "1"
             Call cmd_hint_Click(100, e)
             ' Tally the four SELECTEDNUMBER slots as they stand after cmd_hint_Click. A slot
             ' holding 0 tallies into NUMBERCOUNT(0), which the search below skips.
@@ -277,8 +277,8 @@ Partial Friend Class Sudoku
 51:
             If ARYROW(2, 0) <> 1 Then GoTo 52
             SELECTEDBOXCOUNT = 2
-            SELECTEDROW = 1
-            SELECTEDCOL = 2
+            txt_row.Text = "1"
+            txt_col.Text = "2"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -287,8 +287,8 @@ Partial Friend Class Sudoku
 52:
             If ARYROW(3, 0) <> 1 Then GoTo 53
             SELECTEDBOXCOUNT = 3
-            SELECTEDROW = 1
-            SELECTEDCOL = 3
+            txt_row.Text = "1"
+            txt_col.Text = "3"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -297,8 +297,8 @@ Partial Friend Class Sudoku
 53:
             If ARYROW(4, 0) <> 1 Then GoTo 54
             SELECTEDBOXCOUNT = 4
-            SELECTEDROW = 2
-            SELECTEDCOL = 1
+            txt_row.Text = "2"
+            txt_col.Text = "1"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -307,8 +307,8 @@ Partial Friend Class Sudoku
 54:
             If ARYROW(5, 0) <> 1 Then GoTo 55
             SELECTEDBOXCOUNT = 5
-            SELECTEDROW = 2
-            SELECTEDCOL = 2
+            txt_row.Text = "2"
+            txt_col.Text = "2"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -317,8 +317,8 @@ Partial Friend Class Sudoku
 55:
             If ARYROW(6, 0) <> 1 Then GoTo 56
             SELECTEDBOXCOUNT = 6
-            SELECTEDROW = 2
-            SELECTEDCOL = 3
+            txt_row.Text = "2"
+            txt_col.Text = "3"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -327,8 +327,8 @@ Partial Friend Class Sudoku
 56:
             If ARYROW(7, 0) <> 1 Then GoTo 57
             SELECTEDBOXCOUNT = 7
-            SELECTEDROW = 3
-            SELECTEDCOL = 1
+            txt_row.Text = "3"
+            txt_col.Text = "1"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -337,8 +337,8 @@ Partial Friend Class Sudoku
 57:
             If ARYROW(8, 0) <> 1 Then GoTo 58
             SELECTEDBOXCOUNT = 8
-            SELECTEDROW = 3
-            SELECTEDCOL = 2
+            txt_row.Text = "3"
+            txt_col.Text = "2"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1
@@ -347,8 +347,8 @@ Partial Friend Class Sudoku
 58:
             If ARYROW(9, 0) <> 1 Then GoTo 59
             SELECTEDBOXCOUNT = 9
-            SELECTEDROW = 3
-            SELECTEDCOL = 3
+            txt_row.Text = "3"
+            txt_col.Text = "3"
             Call cmd_hint_Click(100, e)
             NUMBERCOUNT(SELECTEDNUMBER1) = NUMBERCOUNT(SELECTEDNUMBER1) + 1
             NUMBERCOUNT(SELECTEDNUMBER2) = NUMBERCOUNT(SELECTEDNUMBER2) + 1

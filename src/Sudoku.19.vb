@@ -233,7 +233,7 @@ Partial Friend Class Sudoku
 ERRORX:
         MsgBox("Error in rate routine", 64)
     End Sub
-    Private Sub AdvButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AdvButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         ' CHOSENNUMBER must be set before the display handler runs, since that handler is called
         ' next.
         CHOSENNUMBER = 3
