@@ -542,4 +542,61 @@ errorcmdA:
 
     End Sub
 
+    ''' <summary>
+    ''' The deeper steps 3 to 11 are the nine 3x3 boxes in reading order, Button3a_Click box 1 to
+    ''' Button11a_Click box 9. Each places digits into its box's empty cells of array99.
+    ''' </summary>
+    Private Sub Button3a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(1)
+    End Sub
+    Private Sub Button4a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(2)
+    End Sub
+    Private Sub Button5a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(3)
+    End Sub
+    Private Sub Button6a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(4)
+    End Sub
+    Private Sub Button7a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(5)
+    End Sub
+    Private Sub Button8a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(6)
+    End Sub
+    Private Sub CommandButton9a_Click()
+        SolveBox(7)
+    End Sub
+    Private Sub Button10a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(8)
+    End Sub
+    Private Sub Button11a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SolveBox(9)
+    End Sub
+
+    ''' <summary>
+    ''' From the eliminations in array5, a cell of the box with one digit left gets it, and a digit
+    ''' missing from the box that only one empty cell can take goes there.
+    ''' </summary>
+    Private Sub SolveBox(ByVal box As Integer)
+        Dim i, k, row, col, count, place As Integer
+        row = ((box - 1) \ 3) * 3 + 1 : col = ((box - 1) Mod 3) * 3 + 1
+        For k = 0 To 8
+            If array99(row + k \ 3, col + k Mod 3) = 0 Then
+                count = 0
+                For i = 1 To 9
+                    If array5(i, (row + k \ 3 - 1) * 9 + col + k Mod 3) = 0 Then count = count + 1 : place = i
+                Next i
+                If count = 1 Then array99(row + k \ 3, col + k Mod 3) = place
+            End If
+        Next k
+        For i = 1 To 9
+            count = 0
+            For k = 0 To 8
+                If array99(row + k \ 3, col + k Mod 3) = i Then count = 9
+                If array99(row + k \ 3, col + k Mod 3) = 0 And array5(i, (row + k \ 3 - 1) * 9 + col + k Mod 3) = 0 Then count = count + 1 : place = k
+            Next k
+            If count = 1 Then array99(row + place \ 3, col + place Mod 3) = i
+        Next i
+    End Sub
 End Class
