@@ -1,0 +1,9 @@
+#!/bin/bash
+# Builds the tests, puts the data files beside them as start.sh does, and runs them under Mono
+# with the xunit console runner. Needs an X display.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/SudokuSolver.Tests/SudokuSolver.Tests.vbproj -c Release -o build/tests
+for f in data/*; do cp "$f" "build/tests/\\Program Files\\Sudoku Solver\\$(basename "$f")"; done
+cd build/tests
+mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" SudokuSolver.Tests.dll -parallel none "$@"
