@@ -16,6 +16,8 @@ Friend Module Driver
 
     Public Const Easy As String = "530070000600195000098000060800060003400803001700020006060000280000419005000080079"
     Public Const EasySolved As String = "534678912672195348198342567859761423426853791713924856961537284287419635345286179"
+    Public Const Medium As String = "000260701680070090190004500820100040004602900050003028009300074040050036703018000"
+    Public Const MediumSolved As String = "435269781682571493197834562826195347374682915951743628519326874248957136763418259"
 
     ''' <summary>Opens the form and runs its start-up tick.</summary>
     Function Start() As Sudoku
@@ -86,6 +88,18 @@ Friend Module Driver
         Return True
     End Function
 
+    ''' <summary>True when the image shows the data file of that name, pixel for pixel.</summary>
+    Function Shows(ByVal image As Image, ByVal name As String) As Boolean
+        Dim shown As New Bitmap(image)
+        Dim tile As New Bitmap("\Program Files\Sudoku Solver\" & name)
+        For x As Integer = 0 To tile.Width - 1
+            For y As Integer = 0 To tile.Height - 1
+                If shown.GetPixel(x, y) <> tile.GetPixel(x, y) Then Return False
+            Next
+        Next
+        Return True
+    End Function
+
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If form.GetType.Name = "MessageBoxForm" Then
@@ -95,9 +109,9 @@ Friend Module Driver
                 Dim controls = All(form)
                 Dim path = controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                 If path Is Nothing Then Continue For
-                Dim label As String = If(DialogPath Is Nothing, "Cancel", If(form.Text.Contains("Save"), "Save", "Open"))
+                Dim labels As String() = If(DialogPath Is Nothing, {"Cancel"}, {"Open", "Save"})
                 If DialogPath IsNot Nothing Then path.Text = DialogPath
-                controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = label).PerformClick()
+                controls.OfType(Of Button).First(Function(b) labels.Contains(b.Text.Replace("&", ""))).PerformClick()
             End If
         Next
     End Sub
