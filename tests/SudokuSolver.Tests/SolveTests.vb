@@ -1,21 +1,14 @@
 Public Class SolveTests
     <Fact>
-    Public Sub SolveEasySingleOptionsCompletesAnEasyPuzzle()
+    Public Sub SolveEasyCompletesAnEasyPuzzle()
         Dim form = Start()
-        Enter(form, Easy)
-        Menu(form, form.mnu_solveit)
-        Assert.Equal(EasySolved, Grid(form))
-        Assert.Contains("Sudoku completed", Messages)
-        form.Close()
-    End Sub
-
-    <Fact>
-    Public Sub SolveEasySudokuCompletesAnEasyPuzzle()
-        Dim form = Start()
-        Enter(form, Easy)
-        Menu(form, form.mnu_solveeasy)
-        Assert.Equal(EasySolved, Grid(form))
-        Assert.Contains("Sudoku completed", Messages)
+        For Each item In {form.mnu_solveit, form.mnu_solveeasy}
+            Messages.Clear()
+            Enter(form, Easy)
+            Menu(form, item)
+            Assert.Equal(EasySolved, Grid(form))
+            Assert.Equal({"Sudoku completed"}, Messages)
+        Next
         form.Close()
     End Sub
 
