@@ -51,11 +51,6 @@ Friend Module Driver
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs one of the form's own handlers, for the jobs the trial check locks.</summary>
-    Sub Run(ByVal form As Sudoku, ByVal handler As String)
-        GetType(Sudoku).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {100, EventArgs.Empty})
-    End Sub
-
     ''' <summary>Reads one of the form's private fields.</summary>
     Function Field(ByVal target As Object, ByVal name As String) As Object
         Return target.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)

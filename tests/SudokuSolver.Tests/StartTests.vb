@@ -7,7 +7,7 @@ Public Class StartTests
         Assert.Equal({Trial}, Messages)
         Assert.True(Shows(form.num_5.Image, "Image25.bmp"))
         Assert.True(Shows(form.box81.Image, "Imageblank.bmp"))
-        Assert.True(Shows(form.cmd_delete1.Image, "Imageblank.bmp") = False)
+        Assert.False(Shows(form.cmd_delete1.Image, "Imageblank.bmp"))
         Assert.False(form.mnu_open.Enabled)
         Assert.False(form.mnu_jackpot.Enabled)
         form.Close()
