@@ -70,6 +70,11 @@ Partial Friend Class Sudoku
         SELECTEDNUMBER2 = array5(33, SELECTEDBOX)
         SELECTEDNUMBER3 = array5(34, SELECTEDBOX)
         SELECTEDNUMBER4 = array5(35, SELECTEDBOX)
+        ' Candidates past the fourth have no slot and are still 0 in array5. They are tallied
+        ' here, so the box steps do not take a number for unique that such a cell also holds.
+        For k = 1 To 9
+            If array5(k, SELECTEDBOX) = 0 Then NUMBERCOUNT(k) = NUMBERCOUNT(k) + 1
+        Next k
         ' SELECTEDBOXCOUNT is not changed here, so each hint overwrites the same row of
         ' SELECTEDNUMBERS.
         SELECTEDNUMBERS(SELECTEDBOXCOUNT, 1) = array5(32, SELECTEDBOX)

@@ -28,11 +28,15 @@ Public Class AlgorithmTests
     <Fact>
     Public Sub Algorithm1AddsCorrectDigits()
         Dim form = Start()
-        Enter(form, Easy)
-        Menu(form, form.mnu_solve3by3)
-        Dim grid = Driver.Grid(form)
-        Assert.True(Fits(grid, EasySolved), grid)
-        Assert.True(grid.Count(Function(c) c = "0"c) < Easy.Count(Function(c) c = "0"c))
+        ' In the second puzzle cell (3, 2) can take 2, 3, 5, 7 and 9. Its fifth candidate, 9, is
+        ' open to one other cell of box 1, (1, 2), where 3 belongs.
+        For Each puzzle In {Easy, "004678002600190348108040060800701020406850700713000850961507284280419035345286109"}
+            Enter(form, puzzle)
+            Menu(form, form.mnu_solve3by3)
+            Dim grid = Driver.Grid(form)
+            Assert.True(Fits(grid, EasySolved), grid)
+            Assert.True(grid.Count(Function(c) c = "0"c) < puzzle.Count(Function(c) c = "0"c))
+        Next
         form.Close()
     End Sub
 
