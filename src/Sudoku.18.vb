@@ -498,10 +498,9 @@ End Sub
 
 
 				Dim tquery As DateTime = DateTime.Now
-				Dim tquery2 As String = tquery
-				' The seed is the last character of the culture-formatted current time, e.g. a
-				' string ending in ":37" gives 7. A 0 or a non-digit last character gives 0 from
-				' Val, so it falls back to 3, keeping the seed in 1-9.
+				Dim tquery2 As String = tquery.Second
+				' The seed is the last digit of the current time's seconds, e.g. 37 gives 7. A 0
+				' gives 0 from Val, so it falls back to 3, keeping the seed in 1-9.
 				RANDOMSEED1 = Val(Mid(tquery2, Len(tquery2), 1))
 				If RANDOMSEED1 = 0 Then RANDOMSEED1 = 3
 		End Sub

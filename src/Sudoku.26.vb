@@ -11,7 +11,7 @@ Partial Friend Class Sudoku
 	
 	''' <summary>
 	''' Turns the completed grid in TEXTBOXARRAY into a puzzle. It relabels digits with two pair
-	''' swaps repeated over 20 passes, then blanks one of nine fixed cell sets chosen by
+	''' swaps on each of 20 passes, then blanks one of nine fixed cell sets chosen by
 	''' RANDOMSEED1. Relabeling keeps a valid grid valid, since every row, column and box still
 	''' holds each digit once.
 	''' </summary>
@@ -158,9 +158,9 @@ Partial Friend Class Sudoku
 			' end of error checking
 
         'GENERATE A COMPLETELY NEW/RANDOM SUDOKU PUZZLE
-        msg = CStr(Now) 'get system time. day, mo, yr, etc.
-        ' If the formatted time ends in a letter, Val returns 0 and the next lines turn count into
-        ' 5. count therefore always lies in 1 to 9.
+        msg = CStr(Now.Second) 'get the seconds of the system time
+        ' If the seconds end in 0, Val returns 0 and the next lines turn count into 5. count
+        ' therefore always lies in 1 to 9.
         count = Val(Mid(msg, Len(msg), 1)) ' get last character of the time string and store it
         If count = 0 Then ' if last digit is "0"..
             count = 5 ' .. then store "5"
@@ -171,8 +171,9 @@ Partial Friend Class Sudoku
         If RANDOMSEED1 = count Then RANDOMSEED1 = RANDOMSEED1 + 1 ' randseed can't be same as count
         If RANDOMSEED1 = 10 Then RANDOMSEED1 = 9 ' randseed cannot be "10"
         ' Worked example: RANDOMSEED1 = 3 and count = 5 give temp = 4 and d = 6, so 3 and 5 trade
-        ' places, then 4 and 6.
-        temp = RANDOMSEED1 + 1 ' 2nd random digit
+        ' places, then 4 and 6. temp moves on by one each pass, so the passes do not undo each
+        ' other.
+        temp = (RANDOMSEED1 + x - 1) Mod 9 + 1 ' 2nd random digit
         d = count + 1 ' 4th random digit (3rd is count)
         ' Wrapping keeps temp and d inside 1 to 9. Left at 10, the swap would turn every cell
         ' holding the other digit into 10.

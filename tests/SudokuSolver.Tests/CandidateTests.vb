@@ -69,11 +69,15 @@ Public Class CandidateTests
         Menu(form, form.mnu_createnew)
         Assert.Equal("To generate a new Sudoku puzzle, please load/enter a valid completed puzzle", Messages.Last())
         Enter(form, EasySolved)
+        ' At a second ending in 0 the first pass swaps two pairs of digits that share none; the
+        ' twenty passes must still leave the digits relabeled.
+        Pump(Function() Date.Now.Second Mod 10 = 0 AndAlso Date.Now.Millisecond < 300, 15)
         Menu(form, form.mnu_createnew)
         Assert.StartsWith("Original Sudoku puzzle created.", Messages.Last())
         Dim grid = Driver.Grid(form)
         Assert.Contains("0", grid)
         Assert.True(Valid(grid), grid)
+        Assert.False(Fits(grid, EasySolved), grid)
         form.Close()
     End Sub
 
