@@ -71,7 +71,7 @@ Partial Friend Class Sudoku
         Call Button28_Click(100, e)
         ' The cell index is (row - 1) * 9 + col. For example, row 2, column 3 gives 12.
         SELECTEDROW = txt_row.Text
-        SELECTEDCOL = txt_row.Text
+        SELECTEDCOL = txt_col.Text
         Dim NUMBER As Integer
         NUMBER = SELECTEDROW - 1
         NUMBER = NUMBER * 9
