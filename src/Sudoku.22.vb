@@ -6,8 +6,9 @@ Partial Friend Class Sudoku
         AdvLabel2.Refresh()
         AdvLabel2.Update()
         ' Str puts a leading space before each non-negative number and does not pad with zeros, so
-        ' 5 minutes 7 seconds shows as " 5: 7".
-        AdvLabel2.Text = Str(System.DateTime.Now.Minute) & ":" & Str(System.DateTime.Now.Second)
+        ' 5 minutes 7 seconds shows as " 5: 7". Both come from one reading of the clock.
+        Dim time As DateTime = System.DateTime.Now
+        AdvLabel2.Text = Str(time.Minute) & ":" & Str(time.Second)
     End Sub
 
     Private Sub Panel1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -120,21 +120,21 @@ Partial Friend Class Sudoku
 
             If xx = 2 Then
                 cmd_percent_Click(100, e)
-                ' Str puts a leading space before a non-negative number, so Left(..., 3) keeps
-                ' that space and two characters: 67.5 becomes " 67".
-                lbl_info.Text = Microsoft.VisualBasic.Left(Str(PERCENTCORRECT), 3) + "% complete"
+                ' Int drops the fraction and Str puts a leading space before a non-negative
+                ' number: 67.5 becomes " 67" and 100 stays " 100".
+                lbl_info.Text = Str(Int(PERCENTCORRECT)) + "% complete"
             End If
             If xx = 3 Then
                 cmd_percent_Click(100, e)
-                lbl_info.Text = Microsoft.VisualBasic.Left(Str(PERCENTCORRECT), 3) + "% complete"
+                lbl_info.Text = Str(Int(PERCENTCORRECT)) + "% complete"
             End If
             If xx = 4 Then
                 cmd_percent_Click(100, e)
-                lbl_info.Text = Microsoft.VisualBasic.Left(Str(PERCENTCORRECT), 3) + "% complete"
+                lbl_info.Text = Str(Int(PERCENTCORRECT)) + "% complete"
             End If
             If xx = 6 Then
                 cmd_percent_Click(100, e)
-                lbl_info.Text = "I'm still thinking.." + Microsoft.VisualBasic.Left(Str(PERCENTCORRECT), 3) + "% complete"
+                lbl_info.Text = "I'm still thinking.." + Str(Int(PERCENTCORRECT)) + "% complete"
             End If
             If xx = 7 Then
                 lbl_info.Text = "Click solve again if required"

@@ -60,7 +60,7 @@ Partial Friend Class Sudoku
             Do
                 count += 1
                 line = sr.ReadLine()
-                If count < 1 Then
+                If count < 2 Then
                     MsgBox("file opened" & line)
                 End If
             Loop While Not line Is Nothing

@@ -581,7 +581,7 @@ Partial Friend Class Sudoku
             box81.Invalidate()
             box81.Update()
             box81.Update()
-            box80.Refresh()
+            box81.Refresh()
         End If
         ' Clears the flag after every call, so a nonzero DUMPSWITCH skips only the next redraw,
         ' not later ones.
