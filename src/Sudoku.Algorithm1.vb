@@ -179,7 +179,7 @@ Partial Friend Class Sudoku
 
     End Sub
     Private Sub cmd_advanceprogress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' Any error while repainting the indicator is reported with an Information icon (style 64)
+        ' Any error while repainting the indicator is reported with an Information icon
         ' instead of stopping the solve.
         On Error GoTo 949
         COUNTER88a = COUNTER88a + 1
@@ -221,7 +221,7 @@ Partial Friend Class Sudoku
         End If
         Exit Sub
 949:
-        MsgBox("Error in progressbar1", 64)
+        MsgBox("Error in progressbar1", MsgBoxStyle.Information)
     End Sub
     ''' <summary>
     ''' Handles the top-left box. A cell is filled when, among the box's empty cells, a number

@@ -899,9 +899,9 @@ Partial Friend Class Sudoku
 
 
 ErrorCatch:
-        ' Style 64 is MsgBoxStyle.Information: an OK button with the information icon. The text is
+        ' MsgBoxStyle.Information gives an OK button with the information icon. The text is
         ' the same whatever failed, and no error details are shown to the user.
-        MsgBox("Not able to evaluate choices", 64)
+        MsgBox("Not able to evaluate choices", MsgBoxStyle.Information)
         ' The error ends here. The caller sees a normal return, not an exception, so code that
         ' calls this handler directly cannot tell that the evaluation failed.
         Exit Sub

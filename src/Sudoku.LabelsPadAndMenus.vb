@@ -586,7 +586,7 @@ Partial Friend Class Sudoku
 
         ' This handler only changes the symbol images. The grid is not loaded here, so the player
         ' is prompted to open a file next.
-        MsgBox("Open Sudoku File to start", 64)
+        MsgBox("Open Sudoku File to start", MsgBoxStyle.Information)
     End Sub
 
     Private Sub box1_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles box1.ParentChanged
@@ -603,7 +603,7 @@ Partial Friend Class Sudoku
     End Sub
 
     Private Sub mnu_help_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnu_help.Click
-        MsgBox("Version 3.2. For help and updates, visit www.puzzlesupport.example", 64)
+        MsgBox("Version 3.2. For help and updates, visit www.puzzlesupport.example", MsgBoxStyle.Information)
 
     End Sub
 

@@ -227,11 +227,11 @@ Partial Friend Class Sudoku
         If Difficulty > 270 Then Rating = Diff & "Fiendish"
         If Difficulty > 310 Then Rating = Diff & "Impossible?"
 
-        ' Chr(10) splits the two lines; style 64 shows the information icon.
-        MsgBox(Rating & Chr(10) & percentdiff, 64)
+        ' Chr(10) splits the two lines.
+        MsgBox(Rating & Chr(10) & percentdiff, MsgBoxStyle.Information)
         Exit Sub
 ERRORX:
-        MsgBox("Error in rate routine", 64)
+        MsgBox("Error in rate routine", MsgBoxStyle.Information)
     End Sub
     Private Sub AdvButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         ' CHOSENNUMBER must be set before the display handler runs, since that handler is called
