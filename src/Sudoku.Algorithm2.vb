@@ -511,15 +511,15 @@ Partial Friend Class Sudoku
         ' CELLCOUNT counts the filled cells in the run. A cell counts as empty when Val reads it
         ' as 0, which includes blank text.
         CELLCOUNT = 0
-        If Val(TEXTBOXARRAY(CELLLOCATION)) = CDbl(0) Then
+        If Val(TEXTBOXARRAY(CELLLOCATION)) = 0 Then
         Else
             CELLCOUNT = CELLCOUNT + 1
         End If
-        If Val(TEXTBOXARRAY(CELLLOCATION + 1)) = CDbl(0) Then
+        If Val(TEXTBOXARRAY(CELLLOCATION + 1)) = 0 Then
         Else
             CELLCOUNT = CELLCOUNT + 1
         End If
-        If Val(TEXTBOXARRAY(CELLLOCATION + 2)) = CDbl(0) Then
+        If Val(TEXTBOXARRAY(CELLLOCATION + 2)) = 0 Then
         Else
             CELLCOUNT = CELLCOUNT + 1
         End If
@@ -533,7 +533,7 @@ Partial Friend Class Sudoku
         ' SLICEADDED goes up by exactly 1.
         If CELLCOUNT = 2 Then
             For X = 0 To 2
-                If Val(TEXTBOXARRAY(CELLLOCATION + X)) = CDbl(0) Then
+                If Val(TEXTBOXARRAY(CELLLOCATION + X)) = 0 Then
                     ' Str puts a leading space before a positive number, so the cell holds text
                     ' such as " 5". Val still reads it back as 5.
                     TEXTBOXARRAY(CELLLOCATION + X) = Str(CONSIDEREDNUMBER)
