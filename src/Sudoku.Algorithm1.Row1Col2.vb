@@ -19,7 +19,7 @@ Partial Friend Class Sudoku
             DEPTH = 6
         End If
 		cmd_advanceprogress_Click(100, e)
-		AdvButton9_Click(100, e)
+		cmd_resetcounts_Click(100, e)
 		' Only column 0 of CANDIDATES is used, as an "empty" flag for each box position.
 		CANDIDATES(1, 0) = 0
 		CANDIDATES(2, 0) = 0

@@ -43,7 +43,7 @@ Partial Friend Class Sudoku
 
         cmd_advanceprogress_Click(100, e)
 
-        AdvButton9_Click(100, e)
+        cmd_resetcounts_Click(100, e)
 
         ' Only column 0 of CHECKARRAY is used. It flags each of the nine cells as empty (1) or not
         ' (0).

@@ -19,7 +19,7 @@ Partial Friend Class Sudoku
             DEPTH = 6
         End If
         cmd_advanceprogress_Click(100, e)
-        AdvButton9_Click(100, e)
+        cmd_resetcounts_Click(100, e)
         Dim blankcount, blankscancount, number, counselectednumbers, selectednumbercount As Integer
         rowscan(1, 0) = 0
         rowscan(2, 0) = 0

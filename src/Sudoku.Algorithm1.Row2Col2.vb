@@ -27,7 +27,7 @@ Partial Friend Class Sudoku
 
         cmd_advanceprogress_Click(100, e)
 
-        AdvButton9_Click(100, e)
+        cmd_resetcounts_Click(100, e)
         BOXNUMBERS(1, 0) = 0 : BOXNUMBERS(2, 0) = 0 : BOXNUMBERS(3, 0) = 0
         BOXNUMBERS(4, 0) = 0 : BOXNUMBERS(5, 0) = 0 : BOXNUMBERS(6, 0) = 0
         BOXNUMBERS(7, 0) = 0 : BOXNUMBERS(8, 0) = 0 : BOXNUMBERS(9, 0) = 0

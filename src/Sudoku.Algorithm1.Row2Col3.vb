@@ -12,7 +12,7 @@ Inherits System.Windows.Forms.Form
         If CheckBox1.Checked = True Then DEPTH = 7
         If CheckBox1.Checked = False Then DEPTH = 6
         cmd_advanceprogress_Click(100, e)
-        AdvButton9_Click(100, e)
+        cmd_resetcounts_Click(100, e)
         TEMPSELECTEDNUMBERS(1, 0) = 0
         TEMPSELECTEDNUMBERS(2, 0) = 0
         TEMPSELECTEDNUMBERS(3, 0) = 0

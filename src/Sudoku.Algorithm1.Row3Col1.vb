@@ -20,7 +20,7 @@ Partial Class Sudoku
         ' Handlers are called directly with 100 as the sender. The progress steps here, inside the
         ' branch and at the end run whether or not a cell is placed.
         Call Me.cmd_advanceprogress_Click(100, e)
-        Call AdvButton9_Click(100, e) 'CHECK FOR NEW VALS
+        Call cmd_resetcounts_Click(100, e) 'CHECK FOR NEW VALS
 
         ' Column 0 of each slot flags a cell: 0 means filled and 1 means blank. The other columns
         ' are not used in this routine.

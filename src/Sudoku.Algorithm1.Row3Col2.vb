@@ -14,7 +14,7 @@ Partial Class Sudoku
         Else : DEPTH = 6
         End If
         cmd_advanceprogress_Click(100, e)
-        AdvButton9_Click(100, e)
+        cmd_resetcounts_Click(100, e)
         Dim DEPTH1 As Integer = 0,
          i As Integer = 0,
          ii As Integer = 0

@@ -27,7 +27,7 @@ Partial Class Sudoku
 				' other count skips straight to the final progress call.
 				If Me.CheckBox1.Checked = True Then DEPTH = 7 Else DEPTH = 6
 				cmd_advanceprogress_Click(100, e)
-				AdvButton9_Click(100, e)
+				cmd_resetcounts_Click(100, e)
 				'create array with 1 or 0 where 1 is a blank cell, else 0
 
 				ZEROARRAY(1, 0) = 0

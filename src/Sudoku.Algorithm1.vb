@@ -118,7 +118,7 @@ Partial Friend Class Sudoku
     ''' the previous box cannot match. NUMBERCOUNT and SELECTEDNUMBERS must allow indices 0 to 9 and
     ''' 0 to 4.
     ''' </summary>
-    Private Sub AdvButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_resetcounts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         For counter As Integer = 0 To 9
             NUMBERCOUNT(counter) = 0
             For counter2 As Integer = 0 To 4
@@ -229,7 +229,7 @@ Partial Friend Class Sudoku
     ''' </summary>
     Private Sub cmd_row1_col1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim ARYROW(9, 5) As Object
-        Call AdvButton9_Click(100, e)
+        Call cmd_resetcounts_Click(100, e)
         ' Only boxes with between 3 and DEPTH - 1 empty cells are worked: 3 to 5 empty cells, or 3
         ' to 6 when CheckBox1 is checked.
         If CheckBox1.Checked = True Then DEPTH = 7 Else DEPTH = 6

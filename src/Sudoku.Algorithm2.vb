@@ -11,7 +11,7 @@ Partial Friend Class Sudoku
     ''' that band it does not yet occupy. That target is passed to cmd_checkspare_Click through
     ''' MISSINGROW, MISSINGBOX and CONSIDEREDNUMBER.
     ''' </summary>
-    Private Sub MenuItem9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_minisliceanddice.Click
+    Private Sub mnu_minisliceanddice_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnu_minisliceanddice.Click
         Dim AREA1 As Integer
         Dim AREA2 As Integer
         Dim AREA3 As Integer

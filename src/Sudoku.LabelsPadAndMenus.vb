@@ -608,7 +608,7 @@ Partial Friend Class Sudoku
     End Sub
 
     Private Sub mnu_ratedifficulty_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnu_ratedifficulty.Click
-        cmd_rate_Click_2(100, e)
+        cmd_rate_Click(100, e)
     End Sub
 
     ''' <summary>
@@ -623,12 +623,12 @@ Partial Friend Class Sudoku
     End Sub
 
     ''' <summary>
-    ''' This menu item only forwards to MenuItem11_Click. It is one of the items enabled on
+    ''' This menu item only forwards to cmd_rotateandslice_Click. It is one of the items enabled on
     ''' registration, so both entry points run the same code.
     ''' </summary>
     Private Sub mnu_rotateandslice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnu_rotateandslice.Click
         'rotate and slice
-        MenuItem11_Click(100, e)
+        cmd_rotateandslice_Click(100, e)
     End Sub
 
 End Class

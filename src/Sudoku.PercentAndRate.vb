@@ -127,7 +127,7 @@ Partial Friend Class Sudoku
         For I = 1 To 10000
         Next
     End Sub
-    Private Sub cmd_rate_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_rate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Any runtime error in this routine jumps to ERRORX and shows one generic message.
         On Error GoTo ERRORX
 
@@ -233,7 +233,7 @@ Partial Friend Class Sudoku
 ERRORX:
         MsgBox("Error in rate routine", MsgBoxStyle.Information)
     End Sub
-    Private Sub AdvButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
+    Private Sub button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         ' CHOSENNUMBER must be set before the display handler runs, since that handler is called
         ' next.
         CHOSENNUMBER = 3

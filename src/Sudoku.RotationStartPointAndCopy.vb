@@ -190,7 +190,7 @@ Partial Friend Class Sudoku
         TEXTBOXARRAY(81) = TEXTBOXARRAY2(81)
 
         ' This runs only after all 81 cells hold their rotated values.
-        MenuItem9_Click(100, e)
+        mnu_minisliceanddice_Click(100, e)
 
 
     End Sub

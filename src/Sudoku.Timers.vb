@@ -49,11 +49,11 @@ Partial Friend Class Sudoku
 
         If SOLVESELECTION = 3 Then 'do template match alg
             'follow by up solves
-            MenuItem11_Click(100, e) 'call template match routine
+            cmd_rotateandslice_Click(100, e) 'call template match routine
             cmd_3by3_Click(100, e)
             cmd_solve_Click(100, e)
             cmd_3by3_Click(100, e)
-            MenuItem11_Click(100, e) 'call template match routine
+            cmd_rotateandslice_Click(100, e) 'call template match routine
             cmd_solve_Click(100, e)
             cmd_added.Text = Str(ADDED) & " added"
             cmd_added.Update()

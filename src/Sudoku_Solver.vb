@@ -1,7 +1,7 @@
 Partial Friend Class Sudoku
     Inherits System.Windows.Forms.Form
 
-    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_rotateandslice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Reset before the passes so the label at the end shows only what this run added.
         SLICEADDED = 0
         ROTATION = 0
