@@ -134,11 +134,11 @@ Partial Friend Class Sudoku
 
     End Sub
     ''' <summary>
-    ''' Shares COUNTER88a with cmd_advanceprogress_Click, so timer ticks and manual steps move the
+    ''' Shares PROGRESSSTEP with cmd_advanceprogress_Click, so timer ticks and manual steps move the
     ''' same four-light cycle: 1, 2, 3, then 4, which resets to 0 and lights pro_1.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        COUNTER88a = COUNTER88a + 1
+        PROGRESSSTEP = PROGRESSSTEP + 1
         pro_1.Refresh()
         pro_2.Refresh()
         pro_3.Refresh()
@@ -147,21 +147,21 @@ Partial Friend Class Sudoku
         pro_2.Update()
         pro_3.Update()
         pro_4.Update()
-        If COUNTER88a = 1 Then
+        If PROGRESSSTEP = 1 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.Blue
             pro_3.BackColor = Color.White
             pro_4.BackColor = Color.White
 
         End If
-        If COUNTER88a = 2 Then
+        If PROGRESSSTEP = 2 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.Blue
             pro_4.BackColor = Color.White
 
         End If
-        If COUNTER88a = 3 Then
+        If PROGRESSSTEP = 3 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.White
@@ -169,8 +169,8 @@ Partial Friend Class Sudoku
 
         End If
 
-        If COUNTER88a = 4 Then
-            COUNTER88a = 0
+        If PROGRESSSTEP = 4 Then
+            PROGRESSSTEP = 0
             pro_1.BackColor = Color.Blue
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.White
@@ -182,7 +182,7 @@ Partial Friend Class Sudoku
         ' Any error while repainting the indicator is reported with an Information icon
         ' instead of stopping the solve.
         On Error GoTo 949
-        COUNTER88a = COUNTER88a + 1
+        PROGRESSSTEP = PROGRESSSTEP + 1
         pro_1.Refresh()
         pro_2.Refresh()
         pro_3.Refresh()
@@ -193,27 +193,27 @@ Partial Friend Class Sudoku
         pro_3.Update()
         pro_4.Update()
 
-        If COUNTER88a = 1 Then
+        If PROGRESSSTEP = 1 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.Blue
             pro_3.BackColor = Color.White
             pro_4.BackColor = Color.White
         End If
-        If COUNTER88a = 2 Then
+        If PROGRESSSTEP = 2 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.Blue
             pro_4.BackColor = Color.White
         End If
-        If COUNTER88a = 3 Then
+        If PROGRESSSTEP = 3 Then
             pro_1.BackColor = Color.White
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.White
             pro_4.BackColor = Color.Blue
         End If
 
-        If COUNTER88a > 3 Then
-            COUNTER88a = 0
+        If PROGRESSSTEP > 3 Then
+            PROGRESSSTEP = 0
             pro_1.BackColor = Color.Blue
             pro_2.BackColor = Color.White
             pro_3.BackColor = Color.White

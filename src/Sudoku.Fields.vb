@@ -103,6 +103,6 @@ Partial Class Sudoku : Inherits System.Windows.Forms.Form
     Dim ADDEDBYWHOM() As Integer
 
     Dim DEPTH As Integer
-    Dim COUNTER88a As Integer
+    Dim PROGRESSSTEP As Integer
 
 End Class

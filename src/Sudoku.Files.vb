@@ -84,7 +84,7 @@ Partial Friend Class Sudoku
         Dim ofd As New OpenFileDialog
         Dim sr As StreamReader
         Dim count As Integer
-        Dim i_cal_rows As Object
+        Dim column As Object
         Dim info1 As String
         Dim myVal As String
         Dim filename As String
@@ -125,11 +125,11 @@ Partial Friend Class Sudoku
         sr.Close()
 
 
-        i_cal_rows = 0
-        i_cal_rows = 0
+        column = 0
+        column = 0
         startcounter = 1
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             ' Each row takes 9 characters at odd offsets, one every second character, so a row
             ' spans 18 characters of the first line. Row r starts at offset 18*(r-1)+1. For
             ' example, row 3 column 4 is at 37+2*3 = 43. The line must be at least 162 characters
@@ -138,72 +138,72 @@ Partial Friend Class Sudoku
             myVal = info1.Substring(startcounter, 1)
             ' Val gives 0 for a character that is not a digit, so anything but 1 to 9 in a cell
             ' position loads as 0.
-            array99(1, i_cal_rows) = Val(myVal)
+            array99(1, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 18
-        i_cal_rows = 0
+        column = 0
         startcounter = 19
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(2, i_cal_rows) = Val(myVal)
+            array99(2, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 36
-        i_cal_rows = 0
+        column = 0
         startcounter = 37
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(3, i_cal_rows) = Val(myVal)
+            array99(3, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 54
 
-        i_cal_rows = 0
+        column = 0
         startcounter = 55
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(4, i_cal_rows) = Val(myVal)
+            array99(4, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 72
-        i_cal_rows = 0
+        column = 0
         startcounter = 73
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(5, i_cal_rows) = Val(myVal)
+            array99(5, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 90
-        i_cal_rows = 0
+        column = 0
         startcounter = 91
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(6, i_cal_rows) = Val(myVal)
+            array99(6, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 108
-        i_cal_rows = 0
+        column = 0
         startcounter = 109
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(7, i_cal_rows) = Val(myVal)
+            array99(7, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 126
-        i_cal_rows = 0
+        column = 0
         startcounter = 127
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(8, i_cal_rows) = Val(myVal)
+            array99(8, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 144
-        i_cal_rows = 0
+        column = 0
         startcounter = 145
         Do
-            i_cal_rows = i_cal_rows + 1
+            column = column + 1
             myVal = info1.Substring(startcounter, 1)
-            array99(9, i_cal_rows) = Val(myVal)
+            array99(9, column) = Val(myVal)
             startcounter = startcounter + 2
         Loop Until startcounter > 162
 
