@@ -497,11 +497,10 @@ End Sub
 		Private Sub CheckBox1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckStateChanged
 
 
-				Dim tquery As DateTime = DateTime.Now
-				Dim tquery2 As String = tquery.Second
+				Dim seconds As String = DateTime.Now.Second
 				' The seed is the last digit of the current time's seconds, e.g. 37 gives 7. A 0
 				' gives 0 from Val, so it falls back to 3, keeping the seed in 1-9.
-				RANDOMSEED1 = Val(Mid(tquery2, Len(tquery2), 1))
+				RANDOMSEED1 = Val(Mid(seconds, Len(seconds), 1))
 				If RANDOMSEED1 = 0 Then RANDOMSEED1 = 3
 		End Sub
 #Region " Windows Form Designer generated code "
